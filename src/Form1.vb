@@ -18,9 +18,9 @@ Public Class Form1
         Dim NUM As Integer = cboDrive.Items.Count()
         If NUM > 0 Then          '   AS LONG AS I HAVE ONE ITEM
 
-            ' Removes leading entries until the first one is a removable drive, so index 0 is
-            ' always removable before the later passes run.
-            While My.Computer.FileSystem.GetDriveInfo(cboDrive.Items(0)).DriveType <> IO.DriveType.Removable
+            ' Removes leading entries until the first one is a removable drive or the list is
+            ' empty, so index 0 is always removable before the later passes run.
+            While NUM > 0 AndAlso My.Computer.FileSystem.GetDriveInfo(cboDrive.Items(0)).DriveType <> IO.DriveType.Removable
                 cboDrive.Items.RemoveAt(0)
                 NUM = cboDrive.Items.Count()
             End While

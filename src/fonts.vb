@@ -1,0 +1,3 @@
+Public Class fonts
+
+End Class
