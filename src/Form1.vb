@@ -12,7 +12,7 @@ Public Class Form1
         ' added back one at a time as the wizard moves forward.
         tbWiz.Controls.Remove(tbUSB)
         tbWiz.Controls.Remove(tbEnd)
-        txtReadme.Text = My.Computer.FileSystem.OpenTextFileReader(curdir & "\readme.txt").ReadToEnd
+        txtReadme.Text = My.Computer.FileSystem.ReadAllText(curdir & "\readme.txt")
         lblVer.Text = My.Settings.version
         lblWeb.Text = My.Settings.web
         Dim NUM As Integer = cboDrive.Items.Count()
@@ -36,21 +36,21 @@ Public Class Form1
         Next
 
 
-        ' Only index 1 is checked on each pass. Index 0 was already filtered, and the check runs
-        ' only while a second entry exists.
-        For n = 0 To cboDrive.Items.Count - 1
+        ' Each entry after index 0 is checked, from the last one down, so that a removal does not
+        ' move an unchecked entry past the loop. Index 0 was already filtered.
+        For n = cboDrive.Items.Count - 1 To 1 Step -1
             If cboDrive.Items.Count() > 1 Then
-                If My.Computer.FileSystem.GetDriveInfo(cboDrive.Items(1)).DriveType() <> IO.DriveType.Removable Then
-                    cboDrive.Items.RemoveAt(1)
+                If My.Computer.FileSystem.GetDriveInfo(cboDrive.Items(n)).DriveType() <> IO.DriveType.Removable Then
+                    cboDrive.Items.RemoveAt(n)
                 End If
 
             End If
         Next
 
-        For n = 0 To cboDrive.Items.Count - 1
+        For n = cboDrive.Items.Count - 1 To 1 Step -1
             If cboDrive.Items.Count() > 1 Then
-                If My.Computer.FileSystem.GetDriveInfo(cboDrive.Items(1)).IsReady = False Then
-                    cboDrive.Items.RemoveAt(1)
+                If My.Computer.FileSystem.GetDriveInfo(cboDrive.Items(n)).IsReady = False Then
+                    cboDrive.Items.RemoveAt(n)
                 End If
             End If
         Next
@@ -159,10 +159,12 @@ Public Class Form1
     Private Sub btnEnd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEnd.Click
         If cboRestart.Checked = True Then
             btnCanrestart.Visible = True
-            ' The restart is scheduled 60 seconds ahead.
+            ' The restart is scheduled 60 seconds ahead, and the wizard stays open so that it can
+            ' still be cancelled.
             Shell("shutdown -r -t 60", 4)
+        Else
+            End
         End If
-        End
     End Sub
 
     Private Sub btnInstall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInstall.Click
