@@ -161,7 +161,7 @@ Public Class Form1
             btnCanrestart.Visible = True
             ' The restart is scheduled 60 seconds ahead, and the wizard stays open so that it can
             ' still be cancelled.
-            Shell("shutdown -r -t 60", 4)
+            Shell("shutdown -r -t 60", vbNormalNoFocus)
         Else
             End
         End If
@@ -220,7 +220,7 @@ Public Class Form1
 
     Private Sub btnCanrestart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCanrestart.Click
         ' shutdown -a cancels a restart that is still pending.
-        Shell("shutdown -a", 4)
+        Shell("shutdown -a", vbNormalNoFocus)
         btnCanrestart.Visible = False
         cboRestart.Checked = False
     End Sub
