@@ -197,7 +197,7 @@ Public Class Form1
                     tbWiz.Controls.Add(tbEnd)
                     tbWiz.SelectedTab = tbEnd
                     tbWiz.Controls.Remove(tbUSB)
-                    Dim proc As Process = Process.Start(My.Settings.web & "/gamedisk")
+                    Process.Start(My.Settings.web & "/gamedisk")
                 Else
                     If My.Computer.FileSystem.DirectoryExists(curdir & "\readme") Then
                         My.Computer.FileSystem.DeleteDirectory(curdir & "\readme", FileIO.DeleteDirectoryOption.DeleteAllContents)
@@ -211,7 +211,7 @@ Public Class Form1
     End Sub
 
     Private Sub lblWeb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblWeb.Click
-        Dim proc As Process = Process.Start(My.Settings.web)
+        Process.Start(My.Settings.web)
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
